@@ -134,4 +134,20 @@ Module basOBRILIN
 
     End Sub
 
+    '| ======================================================================================
+    '|  NAME:
+    '|      OpenURL
+    '|  DESCRIPTION:
+    '|      open a URL in the web browser (through xdg-open on Unix)
+    '|  PARAMETERS & DESCRIPTIONS:
+    '|      url: the address to open
+    '| ======================================================================================
+    Public Sub OpenURL(ByVal url As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", url)
+        Else
+            Process.Start(url)
+        End If
+    End Sub
+
 End Module
