@@ -67,7 +67,7 @@ Module basOBRILIN
         ' below.
         Main.Panel1.Top = Main.ClientRectangle.Height - Main.Panel1.ClientRectangle.Height - INT_BUFFER_X
 
-        Main.lblCopyright.Text = "Copyright " & CStr(Now.Year) & " © Example Software"
+        Main.lblCopyright.Text = "Copyright " & Now.Year & " © Example Software"
         Main.lblCopyright.Left = INT_BUFFER_X
         ' Right-aligns the label using Panel1's new width, so this must run after the width is
         ' set.
