@@ -86,7 +86,7 @@ Module basOBRILIN
         Main.lblTITLE.Text = APP_NAME
         Main.lblShortDesc.Text = APP_SHORT_DESC
 
-        Main.ICO.Left = 10
+        Main.ICO.Left = INT_BUFFER_X
         Main.ICO.Top = 3
 
         ' Depends on ICO.Right, so the icon must be placed first.
